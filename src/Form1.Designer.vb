@@ -57,6 +57,7 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(626, 436)
         Me.Controls.Add(Me.Panel1)
         Me.DoubleBuffered = True
+        Me.KeyPreview = True
         Me.Name = "Form1"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Puzzle TorroRen.example"
