@@ -313,7 +313,7 @@ Public Class Form1
         oTA.SetColorMatrix(macierz, Imaging.ColorMatrixFlag.[Default], Imaging.ColorAdjustType.Bitmap)
 
         If Krycie = 1 Then
-            grafika.FillRectangle(New SolidBrush(Color.Red), 0, 0, img.Width, img.Height)
+            grafika.DrawImage(img, 0, 0, img.Width, img.Height)
 
         Else
 

@@ -151,7 +151,7 @@ Public Class Form1Tests
         Assert.Equal(11, f.TrackBar1.Value)
         Assert.InRange(CType(f.BackgroundImage, Bitmap).GetPixel(10, 10).A, 27, 29)
         Keyboard("key", "End")
-        Assert.Equal(Color.Red.ToArgb, CType(f.BackgroundImage, Bitmap).GetPixel(10, 10).ToArgb)
+        Assert.Equal(Global.Puzzle_TorroRen.cba.pl.My.Resources.sp.GetPixel(10, 10), CType(f.BackgroundImage, Bitmap).GetPixel(10, 10))
     End Sub
 
     <Fact>
