@@ -220,14 +220,14 @@ Public Class Form1
         For i As Integer = 0 To WszystkiePuzzle.Count - 1
 
             ' Right and bottom are clamped before left and top, so a piece larger than the window
-            ' ends up at 0. Me.Width includes the border, so the limit is the outer window size.
-            If LokalizacjaPuzzla.Item(i).Location.X + WszystkiePuzzle.Item(i).Width > Me.Width Then
+            ' ends up at 0. The limit is the client area, inside the border.
+            If LokalizacjaPuzzla.Item(i).Location.X + WszystkiePuzzle.Item(i).Width > Me.ClientSize.Width Then
 
-                LokalizacjaPuzzla.Item(i) = New Rectangle(Me.Width - WszystkiePuzzle.Item(i).Width, LokalizacjaPuzzla.Item(i).Location.Y, WszystkiePuzzle.Item(i).Width, WszystkiePuzzle.Item(i).Height)
+                LokalizacjaPuzzla.Item(i) = New Rectangle(Me.ClientSize.Width - WszystkiePuzzle.Item(i).Width, LokalizacjaPuzzla.Item(i).Location.Y, WszystkiePuzzle.Item(i).Width, WszystkiePuzzle.Item(i).Height)
             End If
-            If LokalizacjaPuzzla.Item(i).Location.Y + WszystkiePuzzle.Item(i).Height > Me.Height Then
+            If LokalizacjaPuzzla.Item(i).Location.Y + WszystkiePuzzle.Item(i).Height > Me.ClientSize.Height Then
 
-                LokalizacjaPuzzla.Item(i) = New Rectangle(LokalizacjaPuzzla.Item(i).Location.X, Me.Height - WszystkiePuzzle.Item(i).Height, WszystkiePuzzle.Item(i).Width, WszystkiePuzzle.Item(i).Height)
+                LokalizacjaPuzzla.Item(i) = New Rectangle(LokalizacjaPuzzla.Item(i).Location.X, Me.ClientSize.Height - WszystkiePuzzle.Item(i).Height, WszystkiePuzzle.Item(i).Width, WszystkiePuzzle.Item(i).Height)
             End If
 
             If LokalizacjaPuzzla.Item(i).Location.X < 0 Then

@@ -95,7 +95,7 @@ Public Class Form1Tests
         f.Press(MouseButtons.Left, 30, 30)
         f.MoveTo(5000, 5000)
         f.Release(MouseButtons.Left, 5000, 5000)
-        Assert.Equal(New Point(f.Width - 60, f.Height - 60), At(9))
+        Assert.Equal(New Point(f.ClientSize.Width - 60, f.ClientSize.Height - 60), At(9))
     End Sub
 
     <Fact>
