@@ -59,7 +59,9 @@ Public Class Form1
             If TrzymanyIndexPrecyzyjny.Contains(i) Then
                 ' The tint is drawn under the image, so it shows only where the piece is
                 ' transparent.
-                e.Graphics.FillRectangle(New SolidBrush(Color.FromArgb(50, 255, 0, 0)), LokalizacjaPuzzla.Item(i))
+                Using pedzel As New SolidBrush(Color.FromArgb(50, 255, 0, 0))
+                    e.Graphics.FillRectangle(pedzel, LokalizacjaPuzzla.Item(i))
+                End Using
 
 
             End If
@@ -296,7 +298,9 @@ Public Class Form1
     Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
         ' The slider range 0 to 100 maps to opacity 0 to 1. Its start value of 10 matches the 0.1
         ' used in Load.
+        Dim poprzedni As Image = Me.BackgroundImage
         Me.BackgroundImage = ZmienKrycie(My.Resources.sp, TrackBar1.Value / 100)
+        poprzedni.Dispose()
     End Sub
 
     Public Shared Function ZmienKrycie(ByVal img As Image, Krycie As Single) As Bitmap
