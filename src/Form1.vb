@@ -251,7 +251,7 @@ Public Class Form1
         Me.Invalidate()
     End Sub
 
-    Private Sub main_KeyDown(ByVal sender As Object,
+    Private Sub Form1_KeyDown(ByVal sender As Object,
  ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         Select Case e.KeyCode
@@ -312,9 +312,9 @@ Public Class Form1
         ' opacity 0.1 turns alpha 255 into about 25.
         macierz.Matrix33 = Krycie
 
-        Dim oTA As New Imaging.ImageAttributes
+        Dim atrybuty As New Imaging.ImageAttributes
 
-        oTA.SetColorMatrix(macierz, Imaging.ColorMatrixFlag.[Default], Imaging.ColorAdjustType.Bitmap)
+        atrybuty.SetColorMatrix(macierz, Imaging.ColorMatrixFlag.[Default], Imaging.ColorAdjustType.Bitmap)
 
         If Krycie = 1 Then
             grafika.DrawImage(img, 0, 0, img.Width, img.Height)
@@ -322,7 +322,7 @@ Public Class Form1
         Else
 
             grafika.DrawImage(img, New Rectangle(0, 0, wynik.Width, wynik.Height),
-                0, 0, img.Width, img.Height, GraphicsUnit.Pixel, oTA)
+                0, 0, img.Width, img.Height, GraphicsUnit.Pixel, atrybuty)
 
         End If
 
