@@ -32,7 +32,7 @@ Public Class Form1
                 ' Every image resource whose name lacks "sp" becomes a piece, while sp itself is
                 ' the hint background.
                 If Entry.Key.ToString.Contains("sp") = False Then
-                    Dim img As Image = (Entry.Value)
+                    Dim img As Image = Entry.Value
                     Dim bmp As Bitmap = New Bitmap(img)
 
 
@@ -178,7 +178,7 @@ Public Class Form1
                     ' Passes repeat until one adds nothing to IndexyList, so pieces touching
                     ' already grabbed pieces are pulled in as well. The loop ends because
                     ' IndexyList only grows and cannot exceed the piece count.
-                    While 1
+                    While True
 
                         dalej = True
                         For i As Integer = 0 To TrzymanyIndex.Count - 1
